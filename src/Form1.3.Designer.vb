@@ -1,0 +1,67 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PrevToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents NextToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NextNToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrevPToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnCriptEToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeCriptDToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReplaceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StrConvToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrevInToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NextInToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditEToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CutXToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyCToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasteVToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReplaceRToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StrConvHToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetTToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RefToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TabTToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tab4ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EnterToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents CLSToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents HintsToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RunToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents LogToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents LoadToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents CSRToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RefFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UBasicUToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents StartingSizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button79 As System.Windows.Forms.Button
+    Friend WithEvents Button42 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button80 As System.Windows.Forms.Button
+    Friend WithEvents Button41 As System.Windows.Forms.Button
+    Friend WithEvents Button20 As System.Windows.Forms.Button
+    Friend WithEvents Button81 As System.Windows.Forms.Button
+    Friend WithEvents Button19 As System.Windows.Forms.Button
+    Friend WithEvents Button40 As System.Windows.Forms.Button
+    Friend WithEvents Button55 As System.Windows.Forms.Button
+    Friend WithEvents Button21 As System.Windows.Forms.Button
+    Friend WithEvents Button82 As System.Windows.Forms.Button
+    Friend WithEvents Button18 As System.Windows.Forms.Button
+    Friend WithEvents Button43 As System.Windows.Forms.Button
+    Friend WithEvents Button83 As System.Windows.Forms.Button
+    Friend WithEvents Button39 As System.Windows.Forms.Button
+    Friend WithEvents Button44 As System.Windows.Forms.Button
+    Friend WithEvents Button22 As System.Windows.Forms.Button
+    Friend WithEvents Button84 As System.Windows.Forms.Button
+    Friend WithEvents Button17 As System.Windows.Forms.Button
+
+End Class
