@@ -299,7 +299,7 @@ PassHexEscape:
         If fileName.ToLower().EndsWith(".enc") Then
             decFileName = _
                 fileName.Substring(0, fileName.Length - 4)
-            decFileName = decFileName.Insert(InStrRev(decFileName, "\"), "_")
+            decFileName = decFileName.Insert(InStrRev(decFileName, IO.Path.DirectorySeparatorChar), "_")
         Else
             decFileName = fileName + ".dec"
         End If

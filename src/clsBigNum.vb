@@ -208,7 +208,7 @@ Public Class clsBigNum
         Dim k As Long, a As String, m As Long
         Dim front, back As String
         ' Digits print in tens: n = 25 prints 30.
-        prec = (n + 9) \ 10 * 10 '計算の精度
+        prec = ((n + 9) \ 10) * 10 '計算の精度
         back = LTrim(Str(c(0))) & "." & vbCrLf & vbCrLf
         j = 1 : m = 1 : a = ""
         ' One group is taken per limb read; the other eight digits queue in a, and only the

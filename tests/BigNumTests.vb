@@ -1,0 +1,26 @@
+Public Class BigNumTests
+
+    Private Const PI50 As String = "3.14159265358979323846264338327950288419716939937510"
+
+    <Fact>
+    Public Sub CalcPiGivesPiDigits()
+        Dim bn As New clsBigNum
+        Dim s As String = bn.CalcPi(50).Replace(vbCrLf, "").Replace(" ", "")
+        Assert.StartsWith(PI50, s)
+    End Sub
+
+    <Fact>
+    Public Sub CalcPi2GivesPiDigits()
+        Dim bn As New clsBigNum
+        Dim s As String = bn.CalcPi2(50).Replace(vbCrLf, "").Replace(" ", "")
+        Assert.StartsWith(PI50, s)
+    End Sub
+
+    <Fact>
+    Public Sub StrSqrGivesSquareRootDigits()
+        Dim bn As New clsBigNum
+        Dim s As String = bn.StrSqr(30, "2").Replace(vbCrLf, "").Replace(" ", "")
+        Assert.Contains("1.41421356237309504880168872420", s)
+    End Sub
+
+End Class
