@@ -183,4 +183,69 @@ Partial Public Class Form1
         Call ScrollToCaretT()
     End Sub
 
+    Private Const INITFILE As String = "EvalCalc.ini"   ''設定ファイル key=value
+    Private Const HINTSFILE As String = "hints.txt"     ''ヒント
+
+    Private Function ReadInitFile() As Dictionary(Of String, String)
+        Dim kv As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+        Dim i As Integer
+        If Not My.Computer.FileSystem.FileExists(INITFILE) Then Return kv
+        For Each s As String In System.IO.File.ReadAllLines(INITFILE)
+            i = InStr(s, "=")
+            If i > 1 Then kv(Trim(_Left(s, i - 1))) = Trim(Mid(s, i + 1))
+        Next
+        Return kv
+    End Function
+
+    ''' <summary>
+    ''' The value of key, or dflt when the settings file does not hold it.
+    ''' </summary>
+    Private Function IniVal(ByVal kv As Dictionary(Of String, String), ByVal key As String, ByVal dflt As Double) As Double
+        If kv.ContainsKey(key) Then Return Val(kv(key))
+        Return dflt
+    End Function
+
+    Private Sub LoadInitFile()
+        Dim kv As Dictionary(Of String, String) = ReadInitFile()
+        angleMode = IniVal(kv, "AngleMode", angleMode)
+        ev.AngleMode = angleMode
+        ev.ansMode = IniVal(kv, "CommaMode", ev.ansMode)
+        ev.divScale = IniVal(kv, "Scale", ev.divScale)
+        ev.tax = IniVal(kv, "Tax", ev.tax)
+        Me.Size = New System.Drawing.Size(IniVal(kv, "Width", Me.Width), IniVal(kv, "Height", Me.Height))
+        ev.alignR = IniVal(kv, "AlignR", ev.alignR)
+        appendMode = IniVal(kv, "AppendMode", appendMode)
+        codingMode = IniVal(kv, "CodingMode", codingMode)
+        stWidth = IniVal(kv, "StartingWidth", stWidth)
+        stHeight = IniVal(kv, "StartingHeight", stHeight)
+        DispAngleMode(ev.AngleMode)
+        DispAnsMode(ev.ansMode)
+    End Sub
+
+    Private Sub SaveInitFile()
+        Dim s As String = ""
+        s &= "AngleMode=" & ev.AngleMode & vbCrLf
+        s &= "CommaMode=" & ev.ansMode & vbCrLf
+        s &= "Scale=" & ev.divScale & vbCrLf
+        s &= "Tax=" & ev.tax & vbCrLf
+        s &= "Width=" & Me.Width & vbCrLf
+        s &= "Height=" & Me.Height & vbCrLf
+        s &= "AlignR=" & ev.alignR & vbCrLf
+        s &= "AppendMode=" & appendMode & vbCrLf
+        s &= "CodingMode=" & codingMode & vbCrLf
+        s &= "StartingWidth=" & stWidth & vbCrLf
+        s &= "StartingHeight=" & stHeight & vbCrLf
+        s &= "UbMode=" & ubMode & vbCrLf
+        myFileSave(INITFILE, s)
+    End Sub
+
+    Private Sub GetUbMode()
+        ubMode = IniVal(ReadInitFile(), "UbMode", 0)
+    End Sub
+
+    Private Sub LoadHintsFile()
+        If Not My.Computer.FileSystem.FileExists(HINTSFILE) Then Exit Sub
+        hints = My.Computer.FileSystem.ReadAllText(HINTSFILE).Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
+    End Sub
+
 End Class

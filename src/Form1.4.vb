@@ -132,6 +132,29 @@ Partial Public Class Form1
         Return rs
     End Function
 
+    ''' <summary>
+    ''' Turns the typed text into a line for EvalStr. The commands that the menus type (GViewer,
+    ''' name@ text) are carried out here and their outcome comes back as a {…} literal.
+    ''' </summary>
+    Public Function Accept(ByVal strs As String) As String
+        Dim i As Integer
+        strs = Trim(TrimCrLf(strs))
+        If strs = "GViewer" Then
+            Dim GViewer1 As New Graph
+            GViewer1.GViewer("")
+            Return "{COMMAND}"
+        End If
+        i = SearchAtMark(strs)
+        If i > 0 Then
+            If UCase(_Left(strs, i - 1)) = "WOLFRAM" Then
+                Dim MyBrowse As New MyBrowser
+                Return "{" & MyBrowse.fWolframAlpha(Trim(Mid(strs, i + 1))) & "}"
+            End If
+            Return "{" & fRunVB(strs) & "}"
+        End If
+        Return Trim(ZenToHan(strs))
+    End Function
+
     Private Sub MakeEcChildBat()
         ' An existing batch file is never overwritten.
         If System.IO.File.Exists("EcChild.bat") Then Return

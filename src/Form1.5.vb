@@ -413,6 +413,7 @@ Partial Public Class Form1
     End Sub
     Public Sub New()
         InitializeComponent()
+        txtB = TextBox1
     End Sub
     Public Function FuncFileLoad(ByVal myFile As String) As String
         Dim s As String = ""

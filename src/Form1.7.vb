@@ -398,6 +398,15 @@ EXIT_REPLACE:
         s = txtB.Text.Substring(StrSelection, StrSelLong)
         Return s
     End Function
+    ''' <summary>
+    ''' Puts strS in place of txtB's selection; the caret ends n characters before the end of strS.
+    ''' </summary>
+    Public Sub SetStrings(ByVal strS As String, ByVal n As Integer)
+        Dim i As Integer = txtB.SelectionStart
+        txtB.Text = txtB.Text.Remove(i, txtB.SelectionLength).Insert(i, strS)
+        txtB.Focus()
+        txtB.Select(i + Len(strS) - n, 0)
+    End Sub
     '±ÄŞÙ¶°³¶İ¸ŞİÆİÍŞ³É×ÌÞ½ÙÉÙ·¶
     Private Sub StrConvHToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StrConvHToolStripMenuItem.Click
         Dim dlgStrConv As New StrConvDialog()
