@@ -15,7 +15,7 @@ Public Class Form1StartTests
                        Assert.Equal(4, f.ubMode)
                        Assert.Equal(hints.Replace(vbLf, vbCrLf), f.hints)
                        ' the start opens its argument (here the test host's) as a file
-                       Assert.Contains(Ui.Seen, Function(s) s.StartsWith("EvalCalc : Open:Sure ?"))
+                       Assert.StartsWith("EvalCalc : Open:Sure ?", Ui.StartSeen)
                    Finally
                        File.Delete("EvalCalc.ini")
                    End Try

@@ -1,6 +1,9 @@
 Imports System.Reflection
 Imports System.Threading
 
+' The windows, the clipboard and the working folder are one for all tests: they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Test helper: runs each test body on one UI thread, as the program's own thread would run it, in
 ''' a working folder of its own that holds the program's readme.txt and hints.txt. A dialog that
@@ -13,6 +16,7 @@ Friend Module Ui
     Private uiThread As Thread
     Public Dir As String
     Public Seen As New List(Of String)      'the dialogs that opened: caption and message
+    Public StartSeen As String              'those that the last start opened
 
     Public Sub Run(ByVal body As Action)
         If uiThread Is Nothing Then
@@ -82,7 +86,12 @@ Friend Module Ui
     ''' <summary>The next dialog that opens is answered with the button named text.</summary>
     Public Sub Answer(ByVal text As String, Optional ByVal input As String = Nothing)
         Answer(Sub(f)
-                   If input IsNot Nothing Then Find(Of TextBox)(f).Text = input
+                   ' the input goes to the dialog's text box, or to a file dialog's file name
+                   If input IsNot Nothing AndAlso All(Of TextBox)(f).Count > 0 Then
+                       Find(Of TextBox)(f).Text = input
+                   ElseIf input IsNot Nothing Then
+                       All(Of ComboBox)(f)(1).Text = input
+                   End If
                    For Each b As Button In All(Of Button)(f)
                        If b.Text.Replace("&", "") = text Then b.PerformClick() : Return
                    Next
@@ -117,6 +126,8 @@ Friend Module Ui
         f1.TextBox2.Clear()
         f1.TextBox1.Focus()
         f1.txtB = f1.TextBox1
+        StartSeen = String.Join(";", Seen)
+        Seen.Clear()
         Return f1
     End Function
 
