@@ -191,6 +191,11 @@ Partial Public Class Form1
             AddListIn() : TextBox1.Clear() : TextBox1.Focus() '' clear, #cls, >#cls
         End If
     End Sub
+    Private Sub Button2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button2.MouseDown, CLSToolStripButton.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Right Then
+            strUndo = TextBox2.Text : AddListOut() : TextBox2.Clear() : AddListOut() '' clear TextBox2
+        End If
+    End Sub
     ''' <summary>
     ''' TextBox2スクロールテキスト用
     ''' </summary>
@@ -219,6 +224,12 @@ Partial Public Class Form1
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click, CSRToolStripButton.Click
         TextBox2.Focus() : TextBox1.Focus()
         TextBox1.SelectionLength = 0 '' SelectionLength=0記述で青色消える アクティブにならない文字列が入っている場合の対策 (KEYS仕様)
+    End Sub
+    Private Sub Button4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button4.MouseDown, CSRToolStripButton.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Right Then
+            '' D → R → G → D
+            angleMode = (angleMode + 1) Mod 3 : ev.AngleMode = angleMode : DispAngleMode(ev.AngleMode)
+        End If
     End Sub
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click, RecallToolStripButton.Click
         Dim p1 As Integer = Me.TextBox1.SelectionStart
@@ -279,10 +290,22 @@ Partial Public Class Form1
         strUndo = TextBox2.Text : AddListOut() : TextBox2.Text = loadFile : AddListOut()
         TextBox2.Focus() : TextBox2.SelectionLength = 0
     End Sub
+    Private Sub Button6_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button6.MouseDown, LoadToolStripButton.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Right Then myFileLoad("EcLogTmp.txt") '' 終了時のログ
+    End Sub
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click, HintsToolStripButton.Click
         strUndo = TextBox2.Text : AddListOut() : TextBox2.Clear() '' clear TextBox2
         TextBox2.Text = hints : AddListOut()
         TextBox2.Focus() : ScrollToCaretT()
+    End Sub
+    Private Sub Button7_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button7.MouseDown, HintsToolStripButton.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Right Then
+            Try
+                Process.Start(HINTSFILE)
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            End Try
+        End If
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click, RunToolStripButton.Click, RunRToolStripMenuItem.Click
@@ -402,7 +425,7 @@ Partial Public Class Form1
         ev.EvalStr("DEPTH_1") : ev.EvalStr("0") : strUndo = TextBox2.Text : AddListOut() : TextBox2.Clear() : AddListOut()
         AddListIn() : TextBox1.Clear() : TextBox2.Focus() : TextBox1.Focus()
     End Sub
-    Private Sub NewNToolStripMenuItem_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NewNToolStripMenuItem.MouseDown
+    Private Sub NewNToolStripMenuItem_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NewNToolStripMenuItem.MouseDown, Button10.MouseDown, NewToolStripButton.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
             Dim result As Integer = MsgBox("Sure ? ", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "EvalCalc : New")
             ' Only a right click on New asks for confirmation. It also forgets loadFile, which a
@@ -547,6 +570,18 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub GradGToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles GradGToolStripMenuItem.Click
         angleMode = 2 : ev.AngleMode = angleMode : DispAngleMode(ev.AngleMode)
+    End Sub
+    ''' <summary>
+    ''' 桁区切り 0, 3, 4
+    ''' </summary>
+    Private Sub Comma0ToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles Comma0ToolStripMenuItem1.Click
+        ev.ansMode = 0 : DispAnsMode(ev.ansMode)
+    End Sub
+    Private Sub Comma3ToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles Comma3ToolStripMenuItem1.Click
+        ev.ansMode = 3 : DispAnsMode(ev.ansMode)
+    End Sub
+    Private Sub Comma4ToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles Comma4ToolStripMenuItem1.Click
+        ev.ansMode = 4 : DispAnsMode(ev.ansMode)
     End Sub
     ''' <summary>
     ''' 小数点下桁数指定

@@ -461,6 +461,13 @@ Partial Public Class Form1
 
 	End Sub
 
+	Private Sub GViewerToolStripButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GViewerToolStripButton.MouseDown
+		If e.Button = Windows.Forms.MouseButtons.Right Then
+			Dim GViewer1 As New Graph
+			GViewer1.GViewer("")
+		End If
+	End Sub
+
 	Private Sub NPlaceToolStripButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NPlaceToolStripButton.Click
 
 		If UCase(Trim(TextBox1.Text)) = "IG" Then

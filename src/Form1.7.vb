@@ -324,6 +324,20 @@ Partial Public Class Form1
     Private Sub StrConvToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StrConvToolStripMenuItem.Click
         SetStrings("StrConv()", 1)
     End Sub
+    ''' <summary>
+    ''' Tools insert items: the item's text, with the caret inside its first {} or ().
+    ''' </summary>
+    Private Sub ToolStripMenuItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click, _
+        ToolStripMenuItem5.Click, ToolStripMenuItem6.Click, ToolStripMenuItem7.Click, ToolStripMenuItem8.Click, ToolStripMenuItem9.Click, _
+        ToolStripMenuItem11.Click, ToolStripMenuItem12.Click, ToolStripMenuItem13.Click, EvalfToolStripMenuItem.Click, _
+        ΣToolStripMenuItem.Click, ΣToolStripMenuItem1.Click, ΠToolStripMenuItem.Click, ΠToolStripMenuItem1.Click, _
+        ΕToolStripMenuItem.Click, ΜToolStripMenuItem.Click
+        Dim s As String = CType(sender, ToolStripMenuItem).Text
+        Dim i As Integer = InStr(s, "{}")
+        If i = 0 Then i = InStr(s, "()")
+        If i = 0 Then i = Len(s)
+        SetStrings(s, Len(s) - i)
+    End Sub
     Private Sub CutXToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CutXToolStripMenuItem.Click, CutToolStripButton.Click
         If txtB.SelectionLength > 0 Then
             txtB.Cut()
@@ -344,6 +358,11 @@ Partial Public Class Form1
             txtB.SelectionLength = 0
         End If
         setFocus()
+    End Sub
+    Private Sub PasteToolStripButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PasteToolStripButton.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Right AndAlso Clipboard.ContainsText() Then
+            SetStrings(TrimCrLf(Clipboard.GetText()), 0)
+        End If
     End Sub
     Private Sub PasteVToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PasteVToolStripMenuItem.Click, PasteToolStripButton.Click
         If Clipboard.GetDataObject.GetDataPresent(DataFormats.Text) Then
@@ -471,6 +490,20 @@ EXIT_REPLACE:
         End If
 
     End Sub
+    Private Sub SaveSToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles SaveSToolStripMenuItem1.Click
+        If MsgBox("Sure ? ", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "EvalCalc : Save Settings") = MsgBoxResult.Ok Then SaveInitFile()
+    End Sub
+    Private Sub FontFToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FontFToolStripMenuItem.Click
+        FontDialog1.Font = TextBox2.Font
+        If FontDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            TextBox1.Font = FontDialog1.Font
+            TextBox2.Font = FontDialog1.Font
+        End If
+    End Sub
+    Private Sub PasswordToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PasswordToolStripMenuItem.Click
+        Dim input As String = InputBox("Password", "EvalCalc : Password", passWord)
+        If input <> "" Then passWord = input '' Escキー　又は 文字列0
+    End Sub
     Private Sub Tab4ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tab4ToolStripMenuItem.Click
         '¾¼ÚÀ³½²İÀİÉÙï³°Ù¼Ş¼ÏÄŞ²Ä¤Ì¿½¾²İ
         SetStrings(Space(4), 0)
@@ -505,6 +538,18 @@ EXIT_REPLACE:
         If s <> "" Then myFileSave("EcLogTmp.txt", s)
     End Sub
 
+    Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.F5 Then Button8_Click(sender, e) '' Run　F5
+    End Sub
+
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        SaveLogTmp()
+    End Sub
+
+    Private Sub ScreenKeyBoadSToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ScreenKeyBoadSToolStripMenuItem.Click, SKeyboardToolStripButton.Click
+        ShowScrKeyBoard()
+    End Sub
+
     Private Sub ScreenKeyBoadSToolStripMenuItem_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ScreenKeyBoadSToolStripMenuItem.MouseDown, SKeyboardToolStripButton.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
             Dim p As New System.Diagnostics.Process
@@ -514,7 +559,7 @@ EXIT_REPLACE:
         Return
     End Sub
 
-    Private Sub CopyToolStripButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CopyToolStripButton.MouseDown
+    Private Sub CopyToolStripButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CopyToolStripButton.MouseDown, Button9.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
             MyCopy()
         End If
@@ -597,6 +642,11 @@ EXIT_REPLACE:
             TextBox1.Focus()
         End If
     End Sub
+    Private Sub CalcCToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CalcCToolStripMenuItem.Click
+        Dim kb As New ScrKeyBoard
+        kb.Owner = Me
+        kb.Show()
+    End Sub
     Private Sub CalcCToolStripMenuItem_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CalcCToolStripMenuItem.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
             Dim MyProcess As New Process
@@ -672,6 +722,21 @@ EXIT_REPLACE:
 
     End Sub
     Private Sub SizeSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SizeSToolStripMenuItem.Click
+        Me.Size = New Size(stWidth, stHeight)
+    End Sub
+
+    Private Sub StartingSizeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StartingSizeToolStripMenuItem.Click
+        stWidth = Me.Width
+        stHeight = Me.Height
+    End Sub
+
+    ''' <summary>
+    ''' 640×480, 640×200, 360×200: the item's text is the starting size, which the window takes.
+    ''' </summary>
+    Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click, ToolStripMenuItem10.Click, ToolStripMenuItem3.Click
+        Dim wh() As String = Split(CType(sender, ToolStripMenuItem).Text, "×")
+        stWidth = wh(0)
+        stHeight = wh(1)
         Me.Size = New Size(stWidth, stHeight)
     End Sub
 
