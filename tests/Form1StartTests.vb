@@ -48,6 +48,10 @@ Public Class Form1StartTests
                    f.TextBox2.Text = String.Join(vbCrLf, "#sum", ">1+1", "plain text", ">>", "2*", "  3", "<<", ">1 + _", "  2")
                    Ui.Click(f.Button8)
                    Assert.Equal(String.Join(vbCrLf, "#sum", ">1+1", "2", ">2*3", "6", ">1 + 2", "3", ""), f.TextBox2.Text)
+                   ' an HTML text opens in the browser window instead
+                   f.TextBox2.Text = "<html><body>1</body></html>"
+                   f.RunRToolStripMenuItem.PerformClick()
+                   Assert.True(Application.OpenForms.OfType(Of MyBrowser)().Single().Visible)
                End Sub)
     End Sub
 

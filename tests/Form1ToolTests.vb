@@ -74,6 +74,13 @@ Public Class Form1ToolTests
                    Assert.Equal("1+2", kb.TextBox1.Text)
                    Ui.Click(kb.NextToolStripButton)
                    Assert.Equal("3", kb.TextBox1.Text)
+                   kb.TextBox1.SelectAll()
+                   Ui.Click(kb.CopyToolStripButton)
+                   Ui.Click(kb.PasteToolStripButton)
+                   Assert.Equal("33", kb.TextBox1.Text)
+                   kb.TextBox1.Select(0, 1)
+                   Ui.Click(kb.CutToolStripButton)
+                   Assert.Equal("3", kb.TextBox1.Text)
                    Ui.Click(kb.NewToolStripButton)
                    Assert.Equal("", kb.TextBox1.Text)
                    ' keys type into its own box; owned by a Ref window, Enter sends there
@@ -113,6 +120,7 @@ Public Class Form1ToolTests
                    Ui.RightClick(f.CalcCToolStripMenuItem)
                    Ui.RightClick(f.HelpHToolStripMenuItem)
                    Assert.Equal(2, Ui.Seen.Count)
+                   Assert.ThrowsAny(Of Exception)(Sub() Ui.RightClick(f.SKeyboardToolStripButton))
                End Sub)
     End Sub
 
