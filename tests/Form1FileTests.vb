@@ -104,12 +104,18 @@ Public Class Form1FileTests
                    Ui.RightClick(f.Button8)
                    Assert.Equal("WScript.Echo 1", File.ReadAllText("vbstmp.vbs"))
                    Assert.Single(Ui.Seen)
-                   ' "\" compiles the editor text as VB and runs its Sub Main: the compiler's
-                   ' errors, or its absence, are reported
-                   f.TextBox1.Text = "\"
-                   f.TextBox2.Text = "Module M" & vbCrLf & "Sub Main()" & vbCrLf & "End Sub" & vbCrLf & "End Module"
-                   Ui.RightClick(f.RunToolStripButton)
-                   Assert.Equal(2, Ui.Seen.Count)
+                   ' "\" compiles the editor text as VB (with the vbnc of stubs/) and runs its Sub Main
+                   Dim path0 As String = Environment.GetEnvironmentVariable("PATH")
+                   Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs")) & ":" & path0)
+                   Try
+                       f.TextBox1.Text = "\"
+                       f.TextBox2.Text = "Module M" & vbCrLf & "Sub Main()" & vbCrLf & "IO.File.WriteAllText(""vb.txt"", ""ran"")" & vbCrLf & "End Sub" & vbCrLf & "End Module"
+                       Ui.RightClick(f.RunToolStripButton)
+                   Finally
+                       Environment.SetEnvironmentVariable("PATH", path0)
+                   End Try
+                   Assert.Equal("ran", File.ReadAllText("vb.txt"))
+                   Assert.Single(Ui.Seen)
                End Sub)
     End Sub
 
