@@ -414,7 +414,7 @@ Partial Public Class Form1
             ' With a selection this copies it and moves the caret to the end of the selection.
             ' Without one, clipboard text is pasted, so one button serves as both copy and paste.
             txtB.Copy() : txtB.Focus() : txtB.SelectionStart += txtB.SelectionLength : txtB.SelectionLength = 0
-        ElseIf Clipboard.GetDataObject.GetDataPresent(DataFormats.Text) Then  '' クリップボードの内容チェック
+        ElseIf Clipboard.ContainsText() Then  '' クリップボードの内容チェック
             txtB.Paste() : txtB.Focus()
         Else
             txtB.Focus() : txtB.SelectionLength = 0 '*** focus/select ***

@@ -365,7 +365,7 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub PasteVToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PasteVToolStripMenuItem.Click, PasteToolStripButton.Click
-        If Clipboard.GetDataObject.GetDataPresent(DataFormats.Text) Then
+        If Clipboard.ContainsText() Then
             txtB.Paste()
             txtB.Focus()
         Else
@@ -408,21 +408,14 @@ EXIT_REPLACE:
     ''' Returns the selected text of txtB, or "" when nothing is selected.
     ''' </summary>
     Function GetStrings() As String
-        Dim StrSelection As Integer
-        Dim StrSelLong As Integer
-        Dim s As String
-        s = ""
-        StrSelection = txtB.SelectionStart
-        StrSelLong = txtB.SelectionLength
-        s = txtB.Text.Substring(StrSelection, StrSelLong)
-        Return s
+        Return txtB.SelectedText
     End Function
     ''' <summary>
     ''' Puts strS in place of txtB's selection; the caret ends n characters before the end of strS.
     ''' </summary>
     Public Sub SetStrings(ByVal strS As String, ByVal n As Integer)
         Dim i As Integer = txtB.SelectionStart
-        txtB.Text = txtB.Text.Remove(i, txtB.SelectionLength).Insert(i, strS)
+        txtB.SelectedText = strS
         txtB.Focus()
         txtB.Select(i + Len(strS) - n, 0)
     End Sub
@@ -471,7 +464,7 @@ EXIT_REPLACE:
             angleMode = dlg.intAngleMode
             ev.AngleMode = angleMode
             ev.ansMode = dlg.intComma
-            ev.divScale = dlg.intScale
+            ev.divScale = Math.Max(0, Math.Min(dlg.intScale, ev.maxScale))
             ev.tax = dlg.dblTax
             wx = dlg.intWidth
             wy = dlg.intHeight

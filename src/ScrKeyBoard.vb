@@ -398,7 +398,7 @@ Public Class ScrKeyBoard
 
     Private Sub PasteToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripButton.Click
         ' Paste runs only when the clipboard holds text.
-        If Clipboard.GetDataObject().GetDataPresent(DataFormats.Text) Then
+        If Clipboard.ContainsText() Then
             TextBox1.Paste()
         End If
         TextBox1.Focus()

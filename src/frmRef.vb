@@ -5,7 +5,7 @@ Public Class frmRef
 
     Public Sub SetStrings(ByVal strS As String, ByVal n As Integer)
         Dim i As Integer = TextBox1.SelectionStart
-        TextBox1.Text = TextBox1.Text.Remove(i, TextBox1.SelectionLength).Insert(i, strS)
+        TextBox1.SelectedText = strS
         TextBox1.Focus()
         TextBox1.Select(i + Len(strS) - n, 0)
     End Sub

@@ -16,6 +16,12 @@ Public Class Form1DialogTests
                    f.ReplaceRToolStripMenuItem.PerformClick()
                    Assert.Equal("a+b+c", f.TextBox2.Text)
                    Assert.Equal("-", f.strFind)
+                   f.TextBox2.Text = "a-b" & vbCrLf & "c-d"
+                   f.TextBox2.SelectAll()
+                   Ui.Answer("OK")
+                   f.ReplaceRToolStripMenuItem.PerformClick()
+                   Assert.Equal("a+b" & vbCrLf & "c+d", f.TextBox2.Text)
+                   f.TextBox2.Text = "a+b+c"
                    f.TextBox2.SelectAll()
                    Ui.Answer(Sub(d)
                                  Dim s As StrConvDialog = d
@@ -88,6 +94,14 @@ Public Class Form1DialogTests
                    Ui.Answer("OK", "500")
                    f.ScaleSToolStripMenuItem.PerformClick()
                    Assert.Equal(100, f.ev.divScale)
+                   ' the Settings dialog keeps the same range
+                   Ui.Answer(Sub(d)
+                                 Dim s As SettingsDialog = d
+                                 s.TextBox1.Text = "-2"
+                                 s.OK_Button.PerformClick()
+                             End Sub)
+                   f.SetTToolStripMenuItem.PerformClick()
+                   Assert.Equal("1", f.ev.EvalStr("2/3"))
                    Ui.Answer("OK", "1.08")
                    f.TaxTToolStripMenuItem1.PerformClick()
                    Assert.Equal("108", f.ev.EvalStr("TAX(100)"))

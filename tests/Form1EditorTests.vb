@@ -107,6 +107,21 @@ Public Class Form1EditorTests
                    Assert.Equal("bcdefa", f.TextBox2.Text)
                    Ui.RightClick(f.CutToolStripButton)
                    Assert.False(Clipboard.ContainsText())
+                   ' an empty clipboard pastes nothing: Paste, right-click Copy, the keyboard window's Paste
+                   Ui.Click(f.PasteToolStripButton)
+                   Ui.RightClick(f.CopyToolStripButton)
+                   Dim kb As New ScrKeyBoard With {.Owner = f}
+                   kb.Show()
+                   Ui.Click(kb.PasteToolStripButton)
+                   Assert.Equal("bcdefa", f.TextBox2.Text)
+                   ' a selection over a line break: Copy takes just it, an insert item replaces just it
+                   f.TextBox2.Text = "ab" & vbCrLf & "cd" & vbCrLf & "ef"
+                   f.TextBox2.Select(0, 6)
+                   f.CopyCToolStripMenuItem.PerformClick()
+                   Assert.Equal("ab" & vbCrLf & "cd", f.strFind)
+                   f.TextBox2.Select(0, 6)
+                   f.ReplaceToolStripMenuItem.PerformClick()
+                   Assert.Equal("Replace({},{})" & vbCrLf & "ef", f.TextBox2.Text)
                End Sub)
     End Sub
 
