@@ -66,6 +66,27 @@ Public Class Crypto
                 Mid(convChar, EscapeLength, 3) = hexCode
                 EscapeLength += 3
 
+            ElseIf Char.IsSurrogatePair(strSource, curChar - 1) Then
+                ' Quadruple % hex escape code
+                ' (A surrogate pair is one code point: make 4 byte transform and continue)
+                UnicodeChar = Char.ConvertToUtf32(strSource, curChar - 1)
+                curChar += 1
+                Mid(hexCode, 2, 2) = Hex(UnicodeChar \ 262144 Or &HF0)
+                Mid(convChar, EscapeLength, 3) = hexCode
+                EscapeLength += 3
+
+                Mid(hexCode, 2, 2) = Hex((UnicodeChar And &H3F000) \ 4096 Or &H80)
+                Mid(convChar, EscapeLength, 3) = hexCode
+                EscapeLength += 3
+
+                Mid(hexCode, 2, 2) = Hex((UnicodeChar And &HFC0) \ 64 Or &H80)
+                Mid(convChar, EscapeLength, 3) = hexCode
+                EscapeLength += 3
+
+                Mid(hexCode, 2, 2) = Hex(UnicodeChar And &H3F Or &H80)
+                Mid(convChar, EscapeLength, 3) = hexCode
+                EscapeLength += 3
+
             ElseIf UnicodeChar >= &H800 And UnicodeChar <= &HFFFF Then
                 'Tripple % hex escape code
                 ' (Make 3 byte transform and continue)
@@ -259,12 +280,16 @@ PassHexEscape:
         Dim writer As New System.IO.StreamWriter(decFileName, False, Encoding.GetEncoding("sjis"))
         Dim reader As New System.IO.StreamReader(decStream, Encoding.GetEncoding("sjis"))
 
-        writer.Write(reader.ReadToEnd())
-        writer.Flush()
-        reader.Close()
-        writer.Close()
+        Try
+            writer.Write(reader.ReadToEnd())
+            writer.Flush()
+            reader.Close()
+        Finally
+            ' A wrong key throws in ReadToEnd: the files are closed all the same.
+            writer.Close()
+            fsDecrypted.Close()
+        End Try
         decStream.Close()
-        fsDecrypted.Close()
 
     End Sub
 
@@ -310,19 +335,22 @@ PassHexEscape:
 
         Dim bytes As Byte() = New Byte(255) {}
         Dim readSize As Integer
-        Do
-            '読み込む
-            readSize = decStream.Read(bytes, 0, bytes.Length)
-            If readSize > 0 Then
-                '書き込む
-                fsDec.Write(bytes, 0, readSize)
-            End If
-        Loop While readSize > 0
-
-        '閉じる
-        decStream.Close()
-        fsDecrypted.Close()
-        fsDec.Close()
+        Try
+            Do
+                '読み込む
+                readSize = decStream.Read(bytes, 0, bytes.Length)
+                If readSize > 0 Then
+                    '書き込む
+                    fsDec.Write(bytes, 0, readSize)
+                End If
+            Loop While readSize > 0
+            '閉じる
+            decStream.Close()
+        Finally
+            ' A wrong key throws in Read: the files are closed all the same.
+            fsDecrypted.Close()
+            fsDec.Close()
+        End Try
     End Sub
 
     Private Shared Function ResizeBytesArray( _
@@ -437,8 +465,8 @@ PassHexEscape:
     End Function
 
     Public Shared Sub CreateKeys(ByRef publicKey As String, ByRef privateKey As String)
-        'RSAのキーを作成する
-        Dim rsa As New Security.Cryptography.RSACryptoServiceProvider()
+        'RSAのキーを作成する (2048 bit; Encrypt and Decrypt take any key size)
+        Dim rsa As New Security.Cryptography.RSACryptoServiceProvider(2048)
 
         '結果をXML文字列で取得(公開鍵のみの場合はパラメータにFalseをセット)
         publicKey = rsa.ToXmlString(False)

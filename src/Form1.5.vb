@@ -88,6 +88,7 @@ Partial Public Class Form1
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             dummy = "ShellError"
         End Try
+        p.Dispose()
         Return dummy
     End Function
     ''' <summary>
@@ -352,8 +353,9 @@ Partial Public Class Form1
                 xx = xx + 1 : If xx > 100 Then xx = xx - 1 : Exit For
                 ' A ">>" block joins every following line, with leading spaces trimmed, up to a
                 ' bare "<<" line, and is stored with a ">" prefix so the second loop treats it as
-                ' one expression.
-                i = i + 1 : expr(xx) = ">" & LTrim(TextBox2.Lines(i))
+                ' one expression. A ">>" on the last line opens an empty block.
+                expr(xx) = ">"
+                If i < TextBox2.Lines.Length - 1 Then i = i + 1 : expr(xx) &= LTrim(TextBox2.Lines(i))
                 While i < TextBox2.Lines.Length - 1
                     i = i + 1
                     If TextBox2.Lines(i) = "<<" Then Exit While

@@ -19,7 +19,7 @@ Partial Public Class Form1
 		Select Case True
 
 			' This branch exits only for .java and .html. Other extensions fall through to the
-			' type switch below. A failed start disposes the process and still exits.
+			' type switch below. A failed start shows its message, disposes the process and exits.
 			Case LCase(Trim(TextBox1.Text)) = "applet", Trim(TextBox1.Text) = "\@", Trim(TextBox1.Text) = "\\"
 
 				Select Case LCase(sExt)
@@ -33,7 +33,8 @@ Partial Public Class Form1
 						End With
 						Try
 							p.Start()
-						Catch
+						Catch ex As Exception
+							MsgBox(ex.Message, MsgBoxStyle.Exclamation)
 							p.Dispose()
 						End Try
 

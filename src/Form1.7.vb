@@ -583,7 +583,7 @@ EXIT_REPLACE:
                 s = TextBox2.Text
                 s = s.Replace("<pre>", "").Replace("</pre>", "")
                 s = s.Replace("<br />", vbNewLine)
-                s = s.Replace("&lt", "<").Replace("&gt", ">")
+                s = s.Replace("&lt;", "<").Replace("&gt;", ">")
                 frmRef.TextBox1.Text = s
             Else
                 If txtB.SelectionLength <> 0 Then

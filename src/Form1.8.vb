@@ -56,6 +56,7 @@ Partial Public Class Form1
             End If
         Catch
             MsgBox(" Read error! : myFileLoad", MsgBoxStyle.Exclamation)
+            Exit Sub
         End Try
         ' CRLF must become LF first so it is not doubled; then lone CR and LF all end up as CRLF.
         s = s.Replace(vbCrLf, vbLf)

@@ -139,7 +139,7 @@ Public Class MyBrowser
             ' Timer counts seconds since midnight, so a wrap at midnight makes the difference
             ' large and ends the wait early instead of never.
             If Math.Abs(DateAndTime.Timer - s) > 10 Then
-                strTitle = "Error!"
+                strTitle = "Error!" : Exit While
             End If
             Application.DoEvents()
         End While
@@ -327,9 +327,10 @@ Public Class MyBrowser
 
     Public Function JsEval(expr As String) As String
         Dim asH = ""
-        ' The expression is placed inside single quotes in the script. The body text after a fixed
-        ' 100 ms wait is the result, for example "1+2" returns "{3}".
-        Dim str As String = "<script>document.write(eval('" & expr & "'));</script>"
+        ' The expression is placed inside single quotes in the script, its backslashes and quotes
+        ' escaped. The body text after a fixed 100 ms wait is the result, for example "1+2"
+        ' returns "{3}".
+        Dim str As String = "<script>document.write(eval('" & expr.Replace("\", "\\").Replace("'", "\'") & "'));</script>"
         Me.WebBrowser1.DocumentText = str
         Graph.mySleep(100)
         Try

@@ -211,12 +211,15 @@ Public Class clsBigNum
         prec = ((n + 9) \ 10) * 10 '計算の精度
         back = LTrim(Str(c(0))) & "." & vbCrLf & vbCrLf
         j = 1 : m = 1 : a = ""
-        ' One group is taken per limb read; the other eight digits queue in a, and only the
-        ' first prec digits print.
+        ' A limb is read only when ten digits or fewer queue in a; one group of ten is taken
+        ' per pass, and only the first prec digits print.
         Do While prec >= (m * 10)
-            front = LTrim(Str(c(j)))
-            Do While Len(front) < CN : front = "0" & front : Loop
-            a = a & front
+            If Len(a) <= 10 Then
+                front = LTrim(Str(c(j)))
+                Do While Len(front) < CN : front = "0" & front : Loop
+                a = a & front
+                j = j + 1
+            End If
             If Len(a) > 10 Then
                 Dim now As String
                 now = Left(a, 10)
@@ -230,7 +233,6 @@ Public Class clsBigNum
                 If (m Mod 100 = 0) And prec <> (m * 10) Then back = back & vbCrLf
                 m = m + 1
             End If
-            j = j + 1
         Loop
         PrintResult = back
     End Function
@@ -359,6 +361,8 @@ Public Class clsBigNum
         ' Example n = 100: 100 becomes 107, DataTop = 107 \ 7 + 3 = 18, and limbs 2 to 16 give
         ' 105 digits.
         DataTop = Int(DataTop / NP) + 1 + 2
+        ' The input's own limbs come on top, so the whole input and the root's integer digits fit.
+        DataTop = DataTop + Len(strExp) \ NP + 1
         ReDim aryData(DataTop)
         lfset(aryData, strExp)
         LSqrt(DataTop, aryData, aryData)

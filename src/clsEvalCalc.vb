@@ -215,7 +215,8 @@ Partial Public Class clsEvalCalc
         AnalSeq(SmpX)
         n = Val(seq(0))
 
-        If n = 0 Then
+        ' A sample (m = ±1) needs two values, as it divides by n - 1.
+        If n = 0 Or (n = 1 And (m = -1 Or m = 1)) Then
             answer = ER
             errMsg += " サンプル数が不適です． : StSg1" & vbCrLf
             Exit Function

@@ -30,6 +30,7 @@ Public Class CryptoTests
     Public Sub UrlEncodingAndDecoding()
         Assert.Equal("a+b%2B%E8%A8%88", Crypto.UrlEncodeUtf8("a b+計"))
         Assert.Equal("", Crypto.UrlEncodeUtf8(""))
+        Assert.Equal("%F0%9F%98%80%E8%A8%88", Crypto.UrlEncodeUtf8(ChrW(&HD83D) & ChrW(&HDE00) & "計"))
         Assert.Equal("a+b%2b%e8%a8%88", Crypto.Url_Encode("a b+計"))
         Assert.Equal("a+b%2B%E8%A8%88", Crypto.Url_EncodeX("a b+計"))
         Assert.Equal("a b+計", Crypto.Url_Decode("a+b%2B%E8%A8%88"))

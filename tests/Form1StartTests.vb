@@ -48,6 +48,10 @@ Public Class Form1StartTests
                    f.TextBox2.Text = String.Join(vbCrLf, "#sum", ">1+1", "plain text", ">>", "2*", "  3", "<<", ">1 + _", "  2")
                    Ui.Click(f.Button8)
                    Assert.Equal(String.Join(vbCrLf, "#sum", ">1+1", "2", ">2*3", "6", ">1 + 2", "3", ""), f.TextBox2.Text)
+                   ' a ">>" on the last line opens an empty block
+                   f.TextBox2.Text = ">1+1" & vbCrLf & ">>"
+                   Ui.Click(f.Button8)
+                   Assert.StartsWith(">1+1" & vbCrLf & "2" & vbCrLf & ">" & vbCrLf, f.TextBox2.Text)
                    ' an HTML text opens in the browser window instead
                    f.TextBox2.Text = "<html><body>1</body></html>"
                    f.RunRToolStripMenuItem.PerformClick()
@@ -95,6 +99,11 @@ Public Class Form1StartTests
                    f.TextBox2.Select(0, 0)
                    Ui.Click(f.RefToolStripButton)
                    Assert.Equal(2, Application.OpenForms.OfType(Of frmRef)().Count())
+                   ' with "@" in the input box, right-click shows the editor's markup unescaped
+                   f.TextBox1.Text = "@"
+                   f.TextBox2.Text = "<pre>&lt;b&gt;x<br />y</pre>"
+                   Ui.RightClick(f.RefToolStripButton, "OnMouseUp")
+                   Assert.Equal("<b>x" & vbCrLf & "y", Application.OpenForms.OfType(Of frmRef)().Last().TextBox1.Text)
                End Sub)
     End Sub
 

@@ -40,6 +40,16 @@ Public Class MyBrowserTests
                    Dim b As New MyBrowser
                    b.OpenNewWindow("page.html")
                    Assert.Equal("Error!", b.strTitle)
+                   ' a second wait, from that marker, ends at the timeout too (the timer ends it otherwise)
+                   Dim t As New Timer With {.Interval = 15000}
+                   AddHandler t.Tick, Sub()
+                                          t.Stop()
+                                          b.strTitle = "no end"
+                                      End Sub
+                   t.Start()
+                   b.OpenNewWindow("page.html")
+                   t.Stop()
+                   Assert.Equal("Error!", b.strTitle)
                    Assert.Equal("Error!", New MyBrowser().GetWBTitle("http://example.invalid/"))
                    Assert.Equal("Error!" & vbCrLf & "http://example.invalid/", Clipboard.GetText())
                End Sub)
