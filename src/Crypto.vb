@@ -277,16 +277,19 @@ PassHexEscape:
         End If
 
 
-        Dim writer As New System.IO.StreamWriter(decFileName, False, Encoding.GetEncoding("sjis"))
+        Dim writer As System.IO.StreamWriter = Nothing
         Dim reader As New System.IO.StreamReader(decStream, Encoding.GetEncoding("sjis"))
 
         Try
-            writer.Write(reader.ReadToEnd())
+            ' The text is read before the file is opened for writing: a wrong key throws in
+            ' ReadToEnd, leaves a file of that name as it was, and the files are closed all the same.
+            Dim text As String = reader.ReadToEnd()
+            writer = New System.IO.StreamWriter(decFileName, False, Encoding.GetEncoding("sjis"))
+            writer.Write(text)
             writer.Flush()
             reader.Close()
         Finally
-            ' A wrong key throws in ReadToEnd: the files are closed all the same.
-            writer.Close()
+            If writer IsNot Nothing Then writer.Close()
             fsDecrypted.Close()
         End Try
         decStream.Close()

@@ -14,6 +14,14 @@ Public Class CryptoTests
         File.Delete(f)
         Crypto.DecryptFileT(f & ".enc", "keyHirakeGoma!")
         Assert.Equal("1+2=3 secret", File.ReadAllText(f))
+        ' a wrong key fails, keeps the file of that name, and leaves no file open
+        Assert.ThrowsAny(Of Security.Cryptography.CryptographicException)(Sub() Crypto.DecryptFileT(f & ".enc", "bad"))
+        Assert.Equal("1+2=3 secret", File.ReadAllText(f))
+        Assert.ThrowsAny(Of Security.Cryptography.CryptographicException)(Sub() Crypto.DecryptFile(f & ".enc", "bad"))
+        For Each g As String In {f, f & ".enc", Path.Combine(dir, "_x.txt")}
+            Using fs As New FileStream(g, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            End Using
+        Next
     End Sub
 
     <Fact>
