@@ -134,21 +134,20 @@ PassHexEscape:
         '.Netの機能を使用してUTF-8でエンコード
         Dim tmp As String = Url_Encode(sSrc, "UTF-8")
 
-        Dim ch1 As Integer, EW As String
+        Dim ch1 As Integer, strCh As String
         Url_EncodeX = ""
-        EW = ""
+        strCh = ""
         ch1 = 0
 
         '%エスケープ部分を大文字に変換
-        ch1 = 1
-        Dim CK006 As Integer = Len(tmp)
-        For ch1 = 1 To CK006
-            EW = Mid(tmp, ch1, 1)
-            If EW = "%" Then
+        Dim tmpLength As Integer = Len(tmp)
+        For ch1 = 1 To tmpLength
+            strCh = Mid(tmp, ch1, 1)
+            If strCh = "%" Then
                 Url_EncodeX = Url_EncodeX & UCase(Mid(tmp, ch1, 3))
                 ch1 = ch1 + 2
             Else
-                Url_EncodeX = Url_EncodeX & EW
+                Url_EncodeX = Url_EncodeX & strCh
             End If
         Next
     End Function

@@ -55,13 +55,13 @@ Partial Public Class Form1
     ''' <summary>
     ''' OSコマンド実行関数
     ''' </summary>
-    ''' <param name="dummy">実行ファイル等</param>
-    Private Function fRunVB(dummy As String) As String
+    ''' <param name="strInput">実行ファイル等</param>
+    Private Function fRunVB(strInput As String) As String
         Dim strCmd As String
         appendMode = 0
         Dim p As New System.Diagnostics.Process()
         p.StartInfo.FileName = "Run_VB.bat"
-        Select Case UCase(dummy)
+        Select Case UCase(strInput)
             Case "RUN@VB"
                 If TextBox2.Text = "" Then Return "ShellError"
                 p.StartInfo.Arguments = "vbtmp.vb"
@@ -70,7 +70,7 @@ Partial Public Class Form1
             Case Else
                 ' InStrRev returns 0 when there is no "@", so the whole string becomes the
                 ' command. Otherwise only the text after the last "@" is used.
-                strCmd = dummy.Substring(InStrRev(dummy, "@")).Trim()
+                strCmd = strInput.Substring(InStrRev(strInput, "@")).Trim()
                 If strCmd = "" Then Return "ShellError"
                 ' Arguments containing a space are wrapped in double quotes so the batch file
                 ' receives them as one argument.
@@ -83,13 +83,13 @@ Partial Public Class Form1
             p.Start()
             ' The return value is "COMMAND" once the process starts and "ShellError" when there is
             ' nothing to run or the start fails.
-            dummy = "COMMAND"
+            strInput = "COMMAND"
         Catch ex As System.Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
-            dummy = "ShellError"
+            strInput = "ShellError"
         End Try
         p.Dispose()
-        Return dummy
+        Return strInput
     End Function
     ''' <summary>
     ''' VB2010 クラス教室/アプリケーション クラス(16)OSコマンド実行

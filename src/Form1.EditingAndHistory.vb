@@ -6,9 +6,9 @@ Partial Public Class Form1
     Private Function addBOL(ByVal n As Integer, ByVal ch As String) As String
         'n ·²Ìß¨Ş²Ô¿°ÄÞ¤ ¤¤ËŞ°¼Ï «ŞÙÄÞÙ¨Ş¼ Î×°ÄŞÃŞØ,
         '¼ŞÁÌŞ²Ä«Ş· Ï Ï n =3 n = 5 n = 10 n= 20 ·¸²Ü ¸ŞÀ
-        Dim strWork, strTru, sousa As String
-        sousa = ch & ch
-        strTru = ""
+        Dim strWork, strResult, strDoubled As String
+        strDoubled = ch & ch
+        strResult = ""
         strWork = ""
         ' Values below 1 become 1, which prefixes every line; this also keeps the Mod below from
         ' dividing by zero.
@@ -19,16 +19,16 @@ Partial Public Class Form1
             '·­·®¶İ¸ŞİÔ¿°ÄÞÈÙà°İ¤Ì0Å°¼ÏÉ²İÃŞÚ²İ
             '·­·®¶İ¸ŞİÔ¿°ÄŞÈÙà°İ¤Ì1Å°¼Ïİ¸Ş/ {3}İ,{5}İ,{10}İ,{20}İ. .
             strWork = TextBox2.Lines(i)
-            If strWork.StartsWith(sousa) Or i Mod n <> 0 Then
-                strTru = strTru + strWork
+            If strWork.StartsWith(strDoubled) Or i Mod n <> 0 Then
+                strResult = strResult + strWork
             Else
-                strTru = strTru + ch + strWork
+                strResult = strResult + ch + strWork
             End If
             If i < TextBox2.Lines.Length - 1 Then
-                strTru = strTru + vbCrLf '¶İ¸ŞİÄŞ°Ù
+                strResult = strResult + vbCrLf '¶İ¸ŞİÄŞ°Ù
             End If
         Next
-        Return strTru
+        Return strResult
     End Function
     ''' <summary>
     ''' Same as the overload above with n = 1: every line gets ch unless it already starts with ch
@@ -36,24 +36,24 @@ Partial Public Class Form1
     ''' </summary>
     Private Function addBOL(ByVal ch As String) As String
         ' Í²Ø¹ÀŞ{3}{5}{10}{20}²İÌß¤ÌïÅÙÉÙ»ŞÆ°Ì§Ú»ï³
-        Dim strWork, strTru, sousa As String
-        sousa = ch & ch
-        strTru = ""
+        Dim strWork, strResult, strDoubled As String
+        strDoubled = ch & ch
+        strResult = ""
         strWork = ""
         For i = 0 To TextBox2.Lines.Length - 1
             '·­·®¶İ¸ŞİÔ¿°ÄÞÈÙà°İ¤Ì2Êßà°²¿İÄİÈ¸ŞÔ°º¯¼ÑÊß°
             strWork = TextBox2.Lines(i)
-            If strWork.StartsWith(sousa) Then
+            If strWork.StartsWith(strDoubled) Then
                 '·­·®¶İ¸ŞİÔ¿°ÄÞ¤Ìİ¸ŞÔ­²ÀŞ-Ÿº¯¼Ñ²İ¼Ş¬½Ş°
-                strTru = strTru + strWork
+                strResult = strResult + strWork
             Else
-                strTru = strTru + ch + strWork
+                strResult = strResult + ch + strWork
             End If
             If i < TextBox2.Lines.Length - 1 Then
-                strTru = strTru + vbCrLf '¶İ¸ŞİÄŞ°Ù
+                strResult = strResult + vbCrLf '¶İ¸ŞİÄŞ°Ù
             End If
         Next
-        Return strTru
+        Return strResult
     End Function
     ''' <summary>
     ''' Returns the caret position as Point(column, row), both counted from 1, by counting LF
@@ -63,9 +63,9 @@ Partial Public Class Form1
     Private Function getPos(ByRef endPos As Integer) As Point
         '·­·®¶Ì³²İÌßÄŞ¸Şİ°¼Ï
         Dim strWork As String
-        Dim intRow, intCol, strLen, iWork As Integer
+        Dim intRow, intCol, intCaret, iWork As Integer
         strWork = TextBox2.Text
-        strLen = TextBox2.SelectionStart
+        intCaret = TextBox2.SelectionStart
         intRow = 1
         iWork = 0
         'iWork=·­·®¶îñÊß½ÁªÙÄÞ¯¸½°¼Ï(¤·²Æ°ÌÊÑÒİÄ×Úà)
@@ -74,14 +74,14 @@ Partial Public Class Form1
             ' endPos ends as the index of the first LF at or after the caret. When no LF follows,
             ' it is set to the text length + 1.
             endPos = strWork.IndexOf(vbLf, iWork)
-            If endPos < 0 Or endPos >= strLen Then Exit While
+            If endPos < 0 Or endPos >= intCaret Then Exit While
             'Lf(&H0A)ºÀ°Ù²ÁİÌ¸Å°
             iWork = endPos + 1
             intRow = intRow + 1
         End While
         If endPos = -1 Then endPos = Len(TextBox2.Text) + 1
         ' iWork is the index where the caret's line starts.
-        intCol = strLen - iWork + 1
+        intCol = intCaret - iWork + 1
         Return New Point(intCol, intRow)
     End Function
     Private Function rowPos(ByRef endPos As Integer) As Integer
@@ -166,18 +166,18 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub AddListIn()
         Dim itm As String
-        Dim t0 As String '¶İ¸ŞİÜ×²Û°ÄŞ°ØÀ²İ
+        Dim strTrim As String '¶İ¸ŞİÜ×²Û°ÄŞ°ØÀ²İ
         cntListIn = exprListIn.Count - 1
         If Trim(TextBox1.Text) = "" Then Exit Sub
         itm = exprListIn.Last
         'last(exprListIn)=ÜŞ½Áª²ÃŞÚÏ²İ¶İ¸ŞİîñÊ½ÙÄŞ°ÚŞ°ÜÀ²İ
-        t0 = Trim(TextBox1.Text)
-        If t0 <> itm Then
+        strTrim = Trim(TextBox1.Text)
+        If strTrim <> itm Then
             Dim idx As Integer
             ' Any earlier copy of the trimmed text is removed so the entry moves to the end, but
             ' the text is stored untrimmed. As in AddListOut, index 1 is removed when the cap is
             ' hit, so index 0 stays.
-            idx = exprListIn.IndexOf(t0)
+            idx = exprListIn.IndexOf(strTrim)
             If idx <> -1 Then exprListIn.RemoveAt(idx)
             exprListIn.Add(TextBox1.Text)
             If exprListIn.Count > MAXEXPRLIST Then

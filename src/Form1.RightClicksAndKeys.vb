@@ -7,7 +7,7 @@ Partial Public Class Form1
 
     Private Sub LoadTextBox2(ByVal strFileName As String, ByVal sw As Boolean)
 
-        Dim kA As Integer
+        Dim iAns As Integer
         Dim str2, str3 As String
         Dim sExt As String = Path.GetExtension(strFileName)
         ' The previous text is kept for recall before the box is overwritten.
@@ -76,13 +76,13 @@ Partial Public Class Form1
 					str2 = "Encode in UTF-8 ? " + vbCrLf + strFileName
 					' The style flags add up as 1 + 2 = 3, which is the Yes/No/Cancel button set,
 					' so the reply is checked against vbYes and vbNo; Cancel loads nothing.
-					kA = MsgBox(str2, MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore, "EvalCalc : Open")
+					iAns = MsgBox(str2, MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore, "EvalCalc : Open")
 
-					If kA = vbYes Then 'UTF-8
+					If iAns = vbYes Then 'UTF-8
 
 						myFileLoad(strFileName, True)
 
-					ElseIf kA = vbNo Then 'Default
+					ElseIf iAns = vbNo Then 'Default
 
 						myFileLoad(strFileName)
 
@@ -91,9 +91,9 @@ Partial Public Class Form1
 				Else
 
 					str3 = "Sure ? " + vbCrLf + strFileName
-					kA = MsgBox(str3, MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "EvalCalc : Open")
+					iAns = MsgBox(str3, MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "EvalCalc : Open")
 
-					If kA = vbOK Then
+					If iAns = vbOK Then
 						myFileLoad(strFileName)
 					End If
 
@@ -340,14 +340,14 @@ Partial Public Class Form1
 		End If
 	End Sub
 
-#Region "16"
+#Region "ナンバープレース"
 
 	Private Sub CalcNPlace1()
 		Dim n As Integer
-		Dim str1 As New clsSudoku
+		Dim sudoku As New clsSudoku
 		Dim buff As String = ""
-		Dim str2 As String = str1.ExtractNum(TextBox2.Text)
-		buff = str1.NumPlace(str2, n)
+		Dim str2 As String = sudoku.ExtractNum(TextBox2.Text)
+		buff = sudoku.NumPlace(str2, n)
 		Select Case n
 			Case -1
 				MsgBox("データに誤りがあります. ", MsgBoxStyle.Exclamation)
@@ -369,7 +369,7 @@ Partial Public Class Form1
 	Private Sub CalcNPlace()
 		Dim i, n, n_len As Integer
 
-		Dim str1 As New clsSudoku
+		Dim sudoku As New clsSudoku
 		Dim buff As String = ""
 		Dim strF As String = ""
 		Dim strT As String = ""
@@ -383,7 +383,7 @@ Partial Public Class Form1
 			If strT.StartsWith("$") Then Continue For
 			strF &= strT
 		Next
-		strF = str1.ExtractNum(strF)
+		strF = sudoku.ExtractNum(strF)
 		n_len = Len(strF)
 
 		' Each 9x9 puzzle needs exactly 81 digits, so 162 digits make two puzzles. Any other
@@ -397,7 +397,7 @@ Partial Public Class Form1
 		For i = 1 To n_len \ 81
 			strT = _Left(strF, 81)
 			strF = Mid(strF, 82)
-			strT = str1.NumPlace(strT, n)
+			strT = sudoku.NumPlace(strT, n)
 			buff &= strT
 			Select Case n
 				Case -2
@@ -654,26 +654,26 @@ Partial Public Class Form1
 			Case e.Control And e.KeyCode = Keys.D3
 
 				Dim strT As String
-				Dim conM, intbufY, intbufP As Integer
-				Dim Q0 As String
+				Dim intStep, intOpen, intClose As Integer
+				Dim strInput As String
 
 				strUndo = TextBox2.Text
 				AddListOut()
-				Q0 = Trim(TextBox1.Text)
+				strInput = Trim(TextBox1.Text)
 				strT = "#"
-				conM = 1
-				' Input "@2{//}" gives conM = 2 and strT = "//". Val reads only the leading
-				' number. Braces count only when both are present and in order; otherwise conM
+				intStep = 1
+				' Input "@2{//}" gives intStep = 2 and strT = "//". Val reads only the leading
+				' number. Braces count only when both are present and in order; otherwise intStep
 				' stays 1 and strT stays "#".
-				If Strings.Left(Q0, 1) = "@" Then
-					conM = CInt(Int(Val(Mid(Q0, 2))))
-					intbufY = InStr(Q0, "{")
-					intbufP = InStr(Q0, "}")
-					If intbufY * intbufP <> 0 And intbufY < intbufP Then
-						strT = Mid(Q0, intbufY + 1, intbufP - intbufY - 1)
+				If Strings.Left(strInput, 1) = "@" Then
+					intStep = CInt(Int(Val(Mid(strInput, 2))))
+					intOpen = InStr(strInput, "{")
+					intClose = InStr(strInput, "}")
+					If intOpen * intClose <> 0 And intOpen < intClose Then
+						strT = Mid(strInput, intOpen + 1, intClose - intOpen - 1)
 					End If
 				End If
-				TextBox2.Text = addBOL(conM, strT)
+				TextBox2.Text = addBOL(intStep, strT)
 				AddListOut()
 				TextBox2.Select(0, 0)
 

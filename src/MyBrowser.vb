@@ -326,7 +326,7 @@ Public Class MyBrowser
     End Sub
 
     Public Function JsEval(expr As String) As String
-        Dim asH = ""
+        Dim strHtml = ""
         ' The expression is placed inside single quotes in the script, its backslashes and quotes
         ' escaped. The body text after a fixed 100 ms wait is the result, for example "1+2"
         ' returns "{3}".
@@ -334,11 +334,11 @@ Public Class MyBrowser
         Me.WebBrowser1.DocumentText = str
         Graph.mySleep(100)
         Try
-            asH = WebBrowser1.Document.Body.InnerHtml 'body.innerHTML;
+            strHtml = WebBrowser1.Document.Body.InnerHtml 'body.innerHTML;
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
-        Return "{" & asH & "}"
+        Return "{" & strHtml & "}"
     End Function
     Public Function getLatestVersion() As String
         Dim LatestV As String = ""
