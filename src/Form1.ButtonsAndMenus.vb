@@ -262,7 +262,7 @@ Partial Public Class Form1
             ' This covers a caret at a line break or at the very end of nonempty text. In that
             ' case the whole line is recalled instead of a single token.
             If _Left(strB, 1) = vbCr Or (TextBox2.SelectionStart = textBox2Len And textBox2Len <> 0) Then '' ＝の右に切れ目があった場合を考慮 & 最終文字
-                yy = 0 + rowPos() - 1   '' 小計列
+                yy = rowPos() - 1   '' 小計列
                 If _Left(TextBox2.Lines(yy), 1) = ">" Then
                     strB = Mid(TextBox2.Lines(yy), 2)
                 Else

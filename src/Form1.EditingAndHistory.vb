@@ -475,10 +475,7 @@ EXIT_REPLACE:
             DispAnsMode(ev.ansMode)
         End If
         If ans = Windows.Forms.DialogResult.Yes Then
-            Dim s1, s2 As String
-            s1 = "Sure ? "
-            s2 = "EvalCalc : Save Settings"
-            ans = MsgBox(s1, MsgBoxStyle.Question + MsgBoxStyle.OkCancel, s2)
+            ans = MsgBox("Sure ? ", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "EvalCalc : Save Settings")
             If ans = MsgBoxResult.Ok Then SaveInitFile()
         End If
 
@@ -549,7 +546,6 @@ EXIT_REPLACE:
             p.StartInfo.FileName = "osk.exe"
             p.Start()
         End If
-        Return
     End Sub
 
     Private Sub CopyToolStripButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CopyToolStripButton.MouseDown, Button9.MouseDown
@@ -611,14 +607,11 @@ EXIT_REPLACE:
             If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 mySelectedPath = FolderBrowserDialog1.SelectedPath
             Else
-                Dim s1, s2 As String
                 Dim iAns As Integer
-                s1 = "Sure ? "
-                s2 = "Select StartUpPath "
                 ' OkCancel (1) plus AbortRetryIgnore (2) gives 3, the Yes/No/Cancel button set.
                 ' Yes selects the startup path, No clears the path, and Cancel leaves it
                 ' unchanged.
-                iAns = MsgBox(s1, MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore, s2)
+                iAns = MsgBox("Sure ? ", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore, "Select StartUpPath ")
                 If iAns = MsgBoxResult.Yes Then
                     mySelectedPath = Application.StartupPath
                 ElseIf iAns = MsgBoxResult.No Then
@@ -650,7 +643,6 @@ EXIT_REPLACE:
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             End Try
         End If
-        Return
     End Sub
     Private Sub AboutAToolStripMenuItem1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AboutToolStripButton.MouseDown, AboutAToolStripMenuItem1.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then

@@ -61,15 +61,11 @@ Partial Public Class Form1
     End Sub
 
     Private Function _Left(ByVal ss As String, ByVal n As Integer) As String
-        Dim rc As String
-        rc = Strings.Left(ss, n)
-        Return rc
+        Return Strings.Left(ss, n)
     End Function
 
     Private Function _Right(ByVal ss As String, ByVal n As Integer) As String
-        Dim rc As String
-        rc = Strings.Right(ss, n)
-        Return rc
+        Return Strings.Right(ss, n)
     End Function
 
     Public Function TrimCrLf(ByVal strs As String) As String

@@ -706,7 +706,7 @@ Partial Public Class Form1
 
 				Dim str As String = ""
 				Dim P2 As Integer
-				Dim i As Integer = 0 + rowPos(P2) - 1
+				Dim i As Integer = rowPos(P2) - 1
 				str = TextBox2.Lines(i)
 				TextBox2.SelectionStart = P2 - 1
 				SetStrings(vbCrLf & str, 0)
@@ -715,7 +715,7 @@ Partial Public Class Form1
 
 				If TextBox2.Text = "" Then Exit Sub
 
-				Dim i As Integer = 0 + rowPos() - 1
+				Dim i As Integer = rowPos() - 1
 				Dim str1 As String = TextBox2.Lines(i)
 				' The new line copies only the leading spaces and tabs of the current line.
 				' e.Handled is never set, so the key still reaches the text box after this.

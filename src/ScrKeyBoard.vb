@@ -334,8 +334,6 @@ Public Class ScrKeyBoard
             tb.Focus()
             tb.Select(i + Len(strS) - n, 0)
         End If
-
-        tb = Nothing
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, EnterToolStripButton.Click
@@ -361,12 +359,9 @@ Public Class ScrKeyBoard
     Private Function GetStrings() As String
         Dim p As Integer = TextBox1.SelectionStart
         Dim n As Integer = TextBox1.SelectionLength
-        Dim str As String = ""
-        str = TextBox1.Text.Substring(p, n)
-        Return str
+        Return TextBox1.Text.Substring(p, n)
     End Function
     Sub SetStringsOwner(ByVal strS As String, ByVal n As Integer)
-        Dim i As Integer = 0
         Select Case intOwn
             Case 0
                 Form1.SetStrings(strS, n)
@@ -476,7 +471,6 @@ Public Class ScrKeyBoard
         Dim exp, rexp As String
         Dim replaceExp As String = ""
 
-        exp = ""
         exp = TextBox1.Text
         rexp = Form1.Accept(exp)
         ' ":" is turned into "," before the text is passed to EvalStr.

@@ -17,7 +17,6 @@ Public Class clsBigNum
     Const NP As Integer = 7
 
     Public Function CalcPi(ByVal n As Integer) As String
-        Dim PrintResult, r As String
         Dim j As Integer
         Dim v As Long
         Dim e1(ML + 2) As Long
@@ -64,11 +63,9 @@ Public Class clsBigNum
             j = -j
             v = v + 2
         Loop While sw1 < L2
-        PrintResult = Me.PrintResult(n, At)
-        Return PrintResult
+        Return PrintResult(n, At)
     End Function
     Function CalcPi2(ByVal n As Integer) As String
-        Dim PrintResult, r As String
         Dim j As Integer
         Dim v As Long
         Dim e1(ML + 2) As Long
@@ -104,8 +101,7 @@ Public Class clsBigNum
             j = -j
             v = v + 2
         Loop While sw1 < L2
-        PrintResult = Me.PrintResult(n, At)
-        Return PrintResult
+        Return PrintResult(n, At)
     End Function
 
 
@@ -127,7 +123,7 @@ Public Class clsBigNum
 
     '・長整数のコピー
     Sub lcpy(ByVal sw As Integer, ByVal a() As Long, ByVal b() As Long)
-        Dim j As Integer : Dim k As Integer
+        Dim k As Integer
         For k = sw To L2
             b(k) = a(k)
         Next
@@ -205,7 +201,7 @@ Public Class clsBigNum
     Function PrintResult(ByVal n As Integer, ByVal c() As Long) As String
         Dim prec As Integer '計算の精度
         Dim j As Integer
-        Dim k As Long, a As String, m As Long
+        Dim a As String, m As Long
         Dim front, back As String
         ' Digits print in tens: n = 25 prints 30.
         prec = ((n + 9) \ 10) * 10 '計算の精度
@@ -336,8 +332,6 @@ Public Class clsBigNum
         Dim i As Integer
         Dim aryData() As Double
         Dim strResult As String
-        Dim strRes7 As String
-        Dim strBuf As String
         Dim DataTop As Integer
         Dim exponent As Integer
         Dim this_digit As String
@@ -357,7 +351,7 @@ Public Class clsBigNum
         If n > 20000 Then DataTop = 20000 : n = DataTop
         If DataTop Mod 10 <> 0 Then DataTop = DataTop + 10
         DataTop = Int(DataTop / 10) * 10
-        If DataTop Mod 7 <> 0 Then DataTop = DataTop + NP
+        If DataTop Mod NP <> 0 Then DataTop = DataTop + NP
         ' Example n = 100: 100 becomes 107, DataTop = 107 \ 7 + 3 = 18, and limbs 2 to 16 give
         ' 105 digits.
         DataTop = Int(DataTop / NP) + 1 + 2
@@ -368,13 +362,13 @@ Public Class clsBigNum
         LSqrt(DataTop, aryData, aryData)
 
         '指数を求める
-        exponent = CInt(Int(Math.Log10(Math.Sqrt(CDbl(Val(strExp & "#")))) + 0.0000000000000001))
+        exponent = CInt(Int(Math.Log10(Math.Sqrt(Val(strExp & "#"))) + 0.0000000000000001))
 
         strResult = CStr(aryData(1))
         For i = 2 To DataTop - 2
             ' Each limb is below EP, so it is padded to exactly seven digits.
             this_digit = StrDup(15, "0") + CStr(aryData(i))
-            this_digit = Right(this_digit, 7)
+            this_digit = Right(this_digit, NP)
             strResult = strResult + this_digit
         Next
 
